@@ -124,11 +124,11 @@ Partial Public Class frmPrincipal
         frmAcercaDe.ShowDialog()
     End Sub
 
-    Private Sub picLogo_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub picLogo_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseEnter
         Cursor = Cursors.Hand
     End Sub
 
-    Private Sub picLogo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub picLogo_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
         Cursor = Cursors.Default
     End Sub
 
