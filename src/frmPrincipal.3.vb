@@ -164,6 +164,9 @@ salir:
             ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileNme, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "ExpedidoEn")
+            If Trim(ExpedidoEn) <> "" Then
+                ExpedidoEn = "Expedido en: " & ExpedidoEn
+            End If
             Elementos = TieneElementosXML(fileNme)
             EmError = False
             If Mid(Elementos, 5, 1) <> 0 Then EmError = True

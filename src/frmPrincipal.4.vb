@@ -108,7 +108,7 @@ Partial Public Class frmPrincipal
             ' 1500000 gives UN MILLON plus QUINIENTOS MIL.
             Case Is < 2000000 : Num2Text = "UN MILLON " & Num2Text(value Mod 1000000)
             Case Is < 1000000000000.0#
-                Num2Text = Num2Text(Int(value / 1000000)) & " MILLONES "
+                Num2Text = Num2Text(Int(value / 1000000)) & " MILLONES"
                 If (value - Int(value / 1000000) * 1000000) Then Num2Text = Num2Text & " " & Num2Text(value - Int(value / 1000000) * 1000000)
             Case 1000000000000.0# : Num2Text = "UN BILLON"
             Case Is < 2000000000000.0#

@@ -31,7 +31,7 @@ Module Program
 
     Private Sub Answer(ByVal context As HttpListenerContext)
         Dim request As New XmlDocument()
-        request.Load(context.Request.InputStream)
+        request.LoadXml(New StreamReader(context.Request.InputStream).ReadToEnd())
         Dim body As XmlNode = request.GetElementsByTagName("Body", "http://schemas.xmlsoap.org/soap/envelope/")(0)
         Dim operation As XmlElement = DirectCast(body.FirstChild, XmlElement)
         Dim arg = Function(name As String) operation(name, Ns).InnerText
@@ -46,6 +46,7 @@ Module Program
             "Result></" & operation.LocalName & "Response></s:Body></s:Envelope>"
         Dim bytes() As Byte = Text.Encoding.UTF8.GetBytes(reply)
         context.Response.ContentType = "text/xml; charset=utf-8"
+        context.Response.ContentLength64 = bytes.Length
         context.Response.OutputStream.Write(bytes, 0, bytes.Length)
         context.Response.Close()
     End Sub
