@@ -202,7 +202,7 @@ Namespace DevExpress.XtraReports.UI
             PrintingSystem.Begin()
             _data = New DataSet()
             If XmlDataPath <> "" Then _data.ReadXml(XmlDataPath)
-            _margin = Find(Of TopMarginBand)(Bands, 100)
+            _margin = BandHeight(Of TopMarginBand)(Bands, 100)
             _footer = Bands.Find(Function(b) TypeOf b Is PageFooterBand AndAlso b.Visible)
             NewPage()
             PrintBands(Bands, New DataRow() {Nothing})
@@ -216,14 +216,14 @@ Namespace DevExpress.XtraReports.UI
             PrintingSystem.Finish()
         End Sub
 
-        Private Shared Function Find(Of T As Band)(ByVal bands As List(Of Band), ByVal otherwise As Integer) As Integer
+        Private Shared Function BandHeight(Of T As Band)(ByVal bands As List(Of Band), ByVal otherwise As Integer) As Integer
             Dim band As Band = bands.Find(Function(b) TypeOf b Is T)
             Return If(band Is Nothing, otherwise, band.Height)
         End Function
 
         Private ReadOnly Property FooterTop As Integer
             Get
-                Return PrintingSystem.PageHeight - Find(Of BottomMarginBand)(Bands, 100) - If(_footer Is Nothing, 0, _footer.Height)
+                Return PrintingSystem.PageHeight - BandHeight(Of BottomMarginBand)(Bands, 100) - If(_footer Is Nothing, 0, _footer.Height)
             End Get
         End Property
 
