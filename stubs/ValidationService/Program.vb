@@ -1,22 +1,21 @@
 ' Stand-in for the invoice validation web service (Service1, SOAP 1.1): a console program that
-' listens on 127.0.0.1 and answers ValidaFoliosCFD and ValidaCSD from datos.txt beside it.
+' listens on 127.0.0.1:8733 (the endpoint of src/app.config) and answers ValidaFoliosCFD and ValidaCSD from datos.txt beside it.
 Module Program
 
     Private Const Ns As String = "http://tempuri.org/"
     Private ReadOnly Folios As New List(Of String())
     Private ReadOnly Certificados As New List(Of String())
 
-    Sub Main(ByVal args() As String)
+    Sub Main()
         For Each line As String In File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "datos.txt"))
             Dim fields() As String = line.Split("|"c)
             If fields(0) = "F" Then Folios.Add(fields)
             If fields(0) = "C" Then Certificados.Add(fields)
         Next
-        Dim port As String = If(args.Length > 0, args(0), "8733")
         Dim listener As New HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Prefixes.Add("http://127.0.0.1:8733/")
         listener.Start()
-        Console.WriteLine("Listening on port " & port)
+        Console.WriteLine("Listening on port 8733")
         Do
             Dim context As HttpListenerContext = listener.GetContext()
             Try
