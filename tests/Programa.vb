@@ -43,8 +43,8 @@ Public Module Programa
         Dim hoja As String = Path.Combine(Application.StartupPath, "Cadena Original Version 2.0.xsl")
         If Path.GetFullPath(hoja) <> Path.GetFullPath(Path.Combine(Datos, Path.GetFileName(hoja))) Then File.Copy(Path.Combine(Datos, Path.GetFileName(hoja)), hoja, True)
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey(Clave).SetValue("Folder", carpeta)
-        ' Under Mono, the WCF client posts the end of a synchronous call to the window's
-        ' synchronization context, which that very call blocks: without one, it completes.
+        ' As the program's start does (My Project/ApplicationEvents.vb): under Mono, the WCF client's
+        ' synchronous call waits for a completion posted to the window's context, which that call blocks.
         WindowsFormsSynchronizationContext.AutoInstall = False
         Dim f As New frmPrincipal()
         f.Show()
