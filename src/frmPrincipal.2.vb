@@ -94,6 +94,7 @@ Partial Public Class frmPrincipal
     Private Sub ObtieneArchivosXMLdeFacturas()
 
         nFiles = 0
+        ArchivosXML = Nothing
         Try
             ' Any error while walking the folder is swallowed. The files collected up to that
             ' point are kept.
@@ -126,7 +127,11 @@ Partial Public Class frmPrincipal
         Dim subdirectoryEntries() As String = System.IO.Directory.GetDirectories(targetDirectory)
 
         For Each subdirectory As String In subdirectoryEntries
-            ProcesaDirectorios(subdirectory)
+            ' A subfolder that cannot be read is skipped; the walk goes on with the rest.
+            Try
+                ProcesaDirectorios(subdirectory)
+            Catch ex As UnauthorizedAccessException
+            End Try
         Next
 
     End Sub
@@ -164,12 +169,13 @@ Partial Public Class frmPrincipal
         End If
 
         For Each fi As System.IO.FileInfo In ArchivosXML
+            Dim reader As XmlTextReader = Nothing
             Try
                 ' The slot is made before parsing, and n only advances after the reader closes. A
-                ' file that throws therefore leaves its slot to be overwritten by the next file.
+                ' file that throws has its reader closed and its slot dropped in the Catch.
                 ReDim Preserve DataFacturas(n)
                 DataFacturas(n).Archivo = fi.FullName
-                Dim reader As XmlTextReader = New XmlTextReader(fi.FullName)
+                reader = New XmlTextReader(fi.FullName)
                 ' With no resolver, DTDs and external entities named in the file are not fetched.
                 reader.XmlResolver = Nothing
                 reader.Read()
@@ -215,6 +221,8 @@ Partial Public Class frmPrincipal
                 reader.Close()
                 n = n + 1
             Catch exc As Exception
+                If reader IsNot Nothing Then reader.Close()
+                ReDim Preserve DataFacturas(n - 1)
             End Try
 
         Next

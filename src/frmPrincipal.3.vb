@@ -15,6 +15,11 @@ Partial Public Class frmPrincipal
     ''' </summary>
     Public fileNme As String
 
+    ''' <summary>
+    ''' The report on display, with its printing system; it is disposed when the next one is shown.
+    ''' </summary>
+    Private reporteMostrado As IDisposable
+
     Friend WithEvents PrintControl1 As DevExpress.XtraPrinting.Control.PrintControl
 
     Private Sub tvFechas_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvFechas.AfterSelect
@@ -71,7 +76,7 @@ salir:
             ' Cents are taken from the fraction. For example, 1234.56 gives 1234 and 0.56 * 100 =
             ' 56. CInt rounds, so a result such as 55.9999 still becomes 56.
             DecimalTotal = CInt((Total - Int(Total)) * 100)
-            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString & "/100"
+            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
             ' "ExpedidoEn" limits each lookup to the ExpedidoEn child of emisor, unlike the "***"
             ' lookups above.
             ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "ExpedidoEn") & " " &
@@ -104,6 +109,8 @@ salir:
             ' The control is bound to the report's printing system before CreateDocument, so the
             ' generated pages appear in it.
             Me.PrintControl1.PrintingSystem = lReporte.PrintingSystem
+            If reporteMostrado IsNot Nothing Then reporteMostrado.Dispose()
+            reporteMostrado = lReporte
             lReporte.CreateDocument()
             OcultaOpcionesBarra()
             ' Runs after the report is shown. The service calls are synchronous, so the form waits
@@ -160,7 +167,7 @@ salir:
             Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileNme, "***")
             intTotal = Num2Text(Int(Total))
             DecimalTotal = CInt((Total - Int(Total)) * 100)
-            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString & "/100"
+            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
             ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileNme, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "ExpedidoEn")
@@ -182,6 +189,8 @@ salir:
             lReporte.XmlDataPath = fileNme
             lReporte.Name = vSerie
             Me.PrintControl1.PrintingSystem = lReporte.PrintingSystem
+            If reporteMostrado IsNot Nothing Then reporteMostrado.Dispose()
+            reporteMostrado = lReporte
             lReporte.CreateDocument()
             OcultaOpcionesBarra()
             ValidacionesDeFactura()
@@ -209,11 +218,13 @@ salir:
         Dim cliente As New CFDCSDSAT.Service1SoapClient()
         Try
             ' An empty or non-numeric anoAprobacion makes CInt throw inside this Try, so it is
-            ' reported as code 4.
+            ' reported through Case Else.
             resFolios = cliente.ValidaFoliosCFD(rfc, serie, folio, noAprobacion, CInt(anoAprobacion))
-        Catch ex As Exception
-            ' Any exception, connection failure or otherwise, is mapped to code 4.
+        Catch ex As Exception When TypeOf ex Is System.ServiceModel.EndpointNotFoundException OrElse TypeOf ex Is TimeoutException
+            ' Only a service that cannot be reached is mapped to code 4.
             resFolios = 4
+        Catch ex As Exception
+            resFolios = -1
         End Try
         Select Case resFolios
             Case 0
@@ -239,8 +250,10 @@ salir:
         ' to the folio message.
         Try
             resCSD = cliente.ValidaCSD(rfc, fecha, noCertificado)
-        Catch ex As Exception
+        Catch ex As Exception When TypeOf ex Is System.ServiceModel.EndpointNotFoundException OrElse TypeOf ex Is TimeoutException
             resCSD = 4
+        Catch ex As Exception
+            resCSD = -1
         End Try
         Select Case resCSD
             Case 0
@@ -265,8 +278,14 @@ salir:
                 Me.barMensajes.Caption = "No se pudo conectar con el servidor de validación."
             Case Else
                 Me.PrintControl1.BackColor = Color.Gray
-                Me.barMensajes.Caption &= "No se pudo validar el CSD de la factura"
+                Me.barMensajes.Caption &= " No se pudo validar el CSD de la factura"
         End Select
+        ' The channel is released once both checks are done; one that cannot close is aborted.
+        Try
+            cliente.Close()
+        Catch ex As Exception
+            cliente.Abort()
+        End Try
     End Sub
 
     ''' <summary>

@@ -14,7 +14,7 @@ Public Class PruebasFactura
             Dim impresos As List(Of String) = Textos(f)
             Muestra(impresos, "Comercial Dos", "BBB020202BBB", "Hidalgo 5 ", "64000 , Monterrey", "Cliente Dos", "CCC030303CCC", "Madero  ", "72000 , Puebla",
                     "B", "7", "2010-04-02T09:00:00", "54321", "2009", "00001000000100000002", "Importacion de equipo", "1800.00", "c2VsbG8gQjc=",
-                    "MIL OCHOCIENTOS PESOS 0/100", "Pedimento", "10 47 3807 0001234", "2010-03-30", "Nuevo Laredo")
+                    "MIL OCHOCIENTOS PESOS 00/100", "Pedimento", "10 47 3807 0001234", "2010-03-30", "Nuevo Laredo")
             Assert.DoesNotContain(impresos, Function(t) t.StartsWith("Expedido en"))
         End Using
     End Sub

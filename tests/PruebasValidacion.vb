@@ -12,6 +12,7 @@ Public Class PruebasValidacion
     <Fact>
     Public Sub ValidaLaFacturaMostrada()
         Assert.Equal("Gray:", Valida(Carpeta("facturas\A1.xml")))
+        Assert.Equal("Gray:No se pudo validar el CFD de la factura", Valida(Modificada("Comprobante", "anoAprobacion", "")))
     End Sub
 
     <Theory>

@@ -57,13 +57,27 @@ Public Class PruebasVentana
     <Fact>
     Public Sub DejaFueraVersionesAnterioresYArchivosIlegibles()
         Using f As New VisFact.frmPrincipal()
-            f.rutaFacturas = Carpeta("facturas\A1.xml", "otras\v1.xml", "otras\roto.xml")
-            Llama(f, "ObtieneArchivosXMLdeFacturas")
-            Llama(f, "ObtieneInfoDeXMLdeFacturas")
-            Llama(f, "LlenaArboles")
+            Dim lee As Action(Of String) = Sub(carpeta)
+                                               f.rutaFacturas = carpeta
+                                               Llama(f, "ObtieneArchivosXMLdeFacturas")
+                                               Llama(f, "ObtieneInfoDeXMLdeFacturas")
+                                               Llama(f, "LlenaArboles")
+                                           End Sub
+            lee(Carpeta("facturas\A1.xml", "otras\v1.xml", "otras\roto.xml"))
             Assert.Equal({"2010-03: 15    A1    Empresa Uno SA de CV"}, Textos(f.tvFechas))
             Assert.Equal({"Empresa Uno SA de CV: 2010-03-15    A1"}, Textos(f.tvEmisor))
             Assert.True(f.versionMenor)
+            ' The unreadable file is closed again.
+            File.Open(Path.Combine(f.rutaFacturas, "roto.xml"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
+            ' The file that fails last leaves no slot behind, to be listed or taken for an old version.
+            f.versionMenor = False
+            lee(Carpeta("otras\roto.xml"))
+            Assert.Empty(f.tvFechas.Nodes)
+            Assert.False(f.versionMenor)
+            ' A folder without invoices keeps none of the files listed before.
+            f.rutaFacturas = Carpeta()
+            Llama(f, "ObtieneArchivosXMLdeFacturas")
+            Assert.Null(f.ArchivosXML)
         End Using
     End Sub
 
