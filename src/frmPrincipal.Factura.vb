@@ -13,7 +13,7 @@ Partial Public Class frmPrincipal
     ''' Path of the invoice XML on display. ValidacionesDeFactura reads it, so it must be set before
     ''' that call.
     ''' </summary>
-    Public fileNme As String
+    Public fileName As String
 
     ''' <summary>
     ''' The report on display, with its printing system; it is disposed when the next one is shown.
@@ -29,18 +29,18 @@ Partial Public Class frmPrincipal
         ClearBackColor(Me.tvFechas)
         ClearBackColor(Me.tvEmisor)
         ' Reset first so that a failed lookup leaves it empty and no report is built.
-        fileNme = ""
+        fileName = ""
         Dim vSerie As String
-        Dim eVe As Integer
+        Dim largoSerie As Integer
         vSerie = ""
-        eVe = 1
+        largoSerie = 1
         ' If DataFacturas is Nothing or the node's Tag cannot be converted, the exception is
-        ' swallowed and fileNme stays empty.
+        ' swallowed and fileName stays empty.
         Try
             For J = 0 To UBound(DataFacturas)
-                eVe = DataFacturas(J).Serie.Length
+                largoSerie = DataFacturas(J).Serie.Length
                 If Int(DataFacturas(J).unico) = Int(Me.tvFechas.SelectedNode.Tag) Then
-                    fileNme = DataFacturas(J).Archivo
+                    fileName = DataFacturas(J).Archivo
                     vSerie = DataFacturas(J).Serie & DataFacturas(J).Folio
                     Me.tvFechas.SelectedNode.BackColor = Color.LightBlue
                     ' Stops at the first entry whose unico matches. Later duplicates are never
@@ -51,7 +51,7 @@ Partial Public Class frmPrincipal
         Catch
         End Try
 salir:
-        If fileNme <> "" Then
+        If fileName <> "" Then
             Dim DecimalTotal As String
             Dim Total As Double
             Dim intTotal As String
@@ -66,12 +66,12 @@ salir:
 
             ' With "***" each part comes from the first child of emisor that has the attribute. A
             ' missing part yields "", which leaves extra spaces.
-            Dom1 = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noInterior", fileNme, "***")
-            Dom2 = ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "***") & ", " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "***")
-            Dom3 = ObtieneDatoDeXML(1, "receptor", "calle", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noExterior", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noInterior", fileNme, "***")
-            Dom4 = ObtieneDatoDeXML(1, "receptor", "codigoPostal", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "localidad", fileNme, "***") & ", " & ObtieneDatoDeXML(1, "receptor", "municipio", fileNme, "***")
+            Dom1 = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noInterior", fileName, "***")
+            Dom2 = ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "localidad", fileName, "***") & ", " & ObtieneDatoDeXML(1, "emisor", "municipio", fileName, "***")
+            Dom3 = ObtieneDatoDeXML(1, "receptor", "calle", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noExterior", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noInterior", fileName, "***")
+            Dom4 = ObtieneDatoDeXML(1, "receptor", "codigoPostal", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "localidad", fileName, "***") & ", " & ObtieneDatoDeXML(1, "receptor", "municipio", fileName, "***")
 
-            Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileNme, "***")
+            Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileName, "***")
             intTotal = Num2Text(Int(Total))
             ' Cents are taken from the fraction. For example, 1234.56 gives 1234 and 0.56 * 100 =
             ' 56. CInt rounds, so a result such as 55.9999 still becomes 56.
@@ -79,9 +79,9 @@ salir:
             NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
             ' "ExpedidoEn" limits each lookup to the ExpedidoEn child of emisor, unlike the "***"
             ' lookups above.
-            ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "ExpedidoEn") & " " &
-                          ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileNme, "ExpedidoEn") & " " &
-                          ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "ExpedidoEn")
+            ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "ExpedidoEn") & " " &
+                          ObtieneDatoDeXML(1, "emisor", "localidad", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileName, "ExpedidoEn") & " " &
+                          ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileName, "ExpedidoEn")
             ' When every part is missing, the string is only the seven joining spaces, and Trim
             ' reduces it to "".
             If Trim(ExpedidoEn) <> "" Then
@@ -89,7 +89,7 @@ salir:
             End If
             ' The result is "T,R,I" with each flag 0 or 1, so character 1 is Traslado, 3 is
             ' Retencion and 5 is InformacionAduanera.
-            Elementos = TieneElementosXML(fileNme)
+            Elementos = TieneElementosXML(fileName)
             EmError = False
             ' EmError is True whenever any InformacionAduanera element exists.
             If Mid(Elementos, 5, 1) <> 0 Then EmError = True
@@ -97,14 +97,14 @@ salir:
             ' XtraReport1 is used for Traslado only and XtraReport2 for Retencion only. Both
             ' present or neither falls to XtraReport3.
             If (Int(Mid(Elementos, 1, 1)) <> 0 And Int(Mid(Elementos, 3, 1)) = 0) Then
-                lReporte = New XtraReport1(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport1(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             ElseIf (Int(Mid(Elementos, 1, 1)) = 0 And Int(Mid(Elementos, 3, 1)) <> 0) Then
-                lReporte = New XtraReport2(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport2(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             Else
-                lReporte = New XtraReport3(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport3(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             End If
 
-            lReporte.XmlDataPath = fileNme
+            lReporte.XmlDataPath = fileName
             lReporte.Name = vSerie
             ' The control is bound to the report's printing system before CreateDocument, so the
             ' generated pages appear in it.
@@ -128,16 +128,16 @@ salir:
 
         ClearBackColor(Me.tvFechas)
         ClearBackColor(Me.tvEmisor)
-        fileNme = ""
+        fileName = ""
         Dim vSerie As String
-        Dim eVe As Integer
+        Dim largoSerie As Integer
         vSerie = ""
-        eVe = 1
+        largoSerie = 1
         Try
             For J = 0 To UBound(DataFacturas)
-                eVe = DataFacturas(J).Serie.Length
+                largoSerie = DataFacturas(J).Serie.Length
                 If Int(DataFacturas(J).unico) = Int(Me.tvEmisor.SelectedNode.Tag) Then
-                    fileNme = DataFacturas(J).Archivo
+                    fileName = DataFacturas(J).Archivo
                     vSerie = DataFacturas(J).Serie & DataFacturas(J).Folio
                     Me.tvEmisor.SelectedNode.BackColor = Color.LightBlue
                     GoTo salir
@@ -146,7 +146,7 @@ salir:
         Catch
         End Try
 salir:
-        If fileNme <> "" Then
+        If fileName <> "" Then
             Dim DecimalTotal As String
             Dim Total As Double
             Dim intTotal As String
@@ -159,34 +159,34 @@ salir:
             Dim ExpedidoEn As String
             Dim Elementos As String
 
-            Dom1 = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noInterior", fileNme, "***")
-            Dom2 = ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "***") & " " & ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "***") & ", " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "***")
-            Dom3 = ObtieneDatoDeXML(1, "receptor", "calle", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noExterior", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noInterior", fileNme, "***")
-            Dom4 = ObtieneDatoDeXML(1, "receptor", "codigoPostal", fileNme, "***") & " " & ObtieneDatoDeXML(1, "receptor", "localidad", fileNme, "***") & ", " & ObtieneDatoDeXML(1, "receptor", "municipio", fileNme, "***")
+            Dom1 = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "noInterior", fileName, "***")
+            Dom2 = ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileName, "***") & " " & ObtieneDatoDeXML(1, "emisor", "localidad", fileName, "***") & ", " & ObtieneDatoDeXML(1, "emisor", "municipio", fileName, "***")
+            Dom3 = ObtieneDatoDeXML(1, "receptor", "calle", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noExterior", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "noInterior", fileName, "***")
+            Dom4 = ObtieneDatoDeXML(1, "receptor", "codigoPostal", fileName, "***") & " " & ObtieneDatoDeXML(1, "receptor", "localidad", fileName, "***") & ", " & ObtieneDatoDeXML(1, "receptor", "municipio", fileName, "***")
 
-            Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileNme, "***")
+            Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileName, "***")
             intTotal = Num2Text(Int(Total))
             DecimalTotal = CInt((Total - Int(Total)) * 100)
             NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
-            ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "ExpedidoEn") & " " &
-                          ObtieneDatoDeXML(1, "emisor", "localidad", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileNme, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileNme, "ExpedidoEn") & " " &
-                          ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileNme, "ExpedidoEn")
+            ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "ExpedidoEn") & " " &
+                          ObtieneDatoDeXML(1, "emisor", "localidad", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileName, "ExpedidoEn") & " " &
+                          ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileName, "ExpedidoEn")
             If Trim(ExpedidoEn) <> "" Then
                 ExpedidoEn = "Expedido en: " & ExpedidoEn
             End If
-            Elementos = TieneElementosXML(fileNme)
+            Elementos = TieneElementosXML(fileName)
             EmError = False
             If Mid(Elementos, 5, 1) <> 0 Then EmError = True
             Dim lReporte
             If (Int(Mid(Elementos, 1, 1)) <> 0 And Int(Mid(Elementos, 3, 1)) = 0) Then
-                lReporte = New XtraReport1(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport1(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             ElseIf (Int(Mid(Elementos, 1, 1)) = 0 And Int(Mid(Elementos, 3, 1)) <> 0) Then
-                lReporte = New XtraReport2(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport2(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             Else
-                lReporte = New XtraReport3(CadenaOriginal(fileNme), ObtieneDatoDeXML(0, "emisor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileNme, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileNme, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileNme, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileNme, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
+                lReporte = New XtraReport3(CadenaOriginal(fileName), ObtieneDatoDeXML(0, "emisor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***"), Dom1, ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "***"), Dom2, ObtieneDatoDeXML(0, "receptor", "nombre", fileName, "***"), ObtieneDatoDeXML(0, "receptor", "rfc", fileName, "***"), Dom3, ObtieneDatoDeXML(1, "receptor", "colonia", fileName, "***"), Dom4, NumTexto, Trim(ExpedidoEn), EmError)
             End If
 
-            lReporte.XmlDataPath = fileNme
+            lReporte.XmlDataPath = fileName
             lReporte.Name = vSerie
             Me.PrintControl1.PrintingSystem = lReporte.PrintingSystem
             If reporteMostrado IsNot Nothing Then reporteMostrado.Dispose()
@@ -204,16 +204,16 @@ salir:
     ''' </summary>
     Private Sub ValidacionesDeFactura()
         Dim anoAprobacion, noAprobacion, noCertificado, fecha, folio As String
-        Dim rfc As String = ObtieneDatoDeXML(0, "emisor", "rfc", fileNme, "***")
-        Dim serie As String = ObtieneDatoDeXML(-1, "comprobante", "serie", fileNme, "***")
-        folio = ObtieneDatoDeXML(-1, "comprobante", "folio", fileNme, "***")
-        noAprobacion = ObtieneDatoDeXML(-1, "comprobante", "noAprobacion", fileNme, "***")
-        anoAprobacion = ObtieneDatoDeXML(-1, "comprobante", "anoAprobacion", fileNme, "***")
-        fecha = ObtieneDatoDeXML(-1, "comprobante", "fecha", fileNme, "***")
+        Dim rfc As String = ObtieneDatoDeXML(0, "emisor", "rfc", fileName, "***")
+        Dim serie As String = ObtieneDatoDeXML(-1, "comprobante", "serie", fileName, "***")
+        folio = ObtieneDatoDeXML(-1, "comprobante", "folio", fileName, "***")
+        noAprobacion = ObtieneDatoDeXML(-1, "comprobante", "noAprobacion", fileName, "***")
+        anoAprobacion = ObtieneDatoDeXML(-1, "comprobante", "anoAprobacion", fileName, "***")
+        fecha = ObtieneDatoDeXML(-1, "comprobante", "fecha", fileName, "***")
         ' Replaces the 11th character, the "T" separator of an XML dateTime, with a space and
         ' keeps the rest unchanged.
         fecha = Mid(fecha, 1, 10) & " " & Mid(fecha, 12)
-        noCertificado = ObtieneDatoDeXML(-1, "comprobante", "noCertificado", fileNme, "***")
+        noCertificado = ObtieneDatoDeXML(-1, "comprobante", "noCertificado", fileName, "***")
         Dim resFolios, resCSD As Integer
         Dim cliente As New CFDCSDSAT.Service1SoapClient()
         Try
@@ -318,13 +318,13 @@ salir:
                             ' A missing attribute makes GetNamedItem return Nothing, and the
                             ' resulting exception leaves "".
                             ObtieneDatoDeXML = nodeA.Attributes.GetNamedItem(atributo).Value
-                            GoTo salirr
+                            GoTo salir
                         Catch ex As Exception
                             ObtieneDatoDeXML = ""
                         End Try
                     End If
                 Next
-                GoTo salirr
+                GoTo salir
             End If
             Dim nodeList As XmlNodeList = doc.DocumentElement.ChildNodes
             If OoI = 0 Then
@@ -334,14 +334,14 @@ salir:
                         Try
                             Console.WriteLine("-----------> " & nodeE.Attributes.GetNamedItem(atributo).Value)
                             ObtieneDatoDeXML = nodeE.Attributes.GetNamedItem(atributo).Value
-                            GoTo salirr
+                            GoTo salir
                         Catch ex As Exception
                             ObtieneDatoDeXML = ""
                         End Try
                     End If
                     ' If the first matching child lacks the attribute, later siblings with the
                     ' same name are still tried.
-                    If ObtieneDatoDeXML <> "" Then GoTo salirr
+                    If ObtieneDatoDeXML <> "" Then GoTo salir
                 Next
             Else
                 For Each nodeE As XmlNode In nodeList
@@ -364,10 +364,10 @@ salir:
                             End If
                         Next
                     End If
-                    If ObtieneDatoDeXML <> "" Then GoTo salirr
+                    If ObtieneDatoDeXML <> "" Then GoTo salir
                 Next
             End If
-salirr:
+salir:
         Catch ex2 As Exception
             ObtieneDatoDeXML = ""
             Console.Write(ex2.ToString)
@@ -391,7 +391,7 @@ salirr:
         Dim nRetencion As XmlNodeList = doc.GetElementsByTagName("Retencion")
         Dim nInformacionAduanera As XmlNodeList = doc.GetElementsByTagName("InformacionAduanera")
         Dim nodoActual As XmlNode
-        Dim T, R, [In] As Integer
+        Dim T, R, I As Integer
         T = 0
         For Each nodoActual In nTraslado
             T = 1
@@ -400,11 +400,11 @@ salirr:
         For Each nodoActual In nRetencion
             R = 1
         Next
-        [In] = 0
+        I = 0
         For Each nodoActual In nInformacionAduanera
-            [In] = 1
+            I = 1
         Next
-        TieneElementosXML = T.ToString & "," & R.ToString & "," & [In].ToString
+        TieneElementosXML = T.ToString & "," & R.ToString & "," & I.ToString
 
     End Function
 
