@@ -2,7 +2,6 @@ Imports System.Xml
 Imports Microsoft.VisualBasic
 Imports System.Math
 Imports System
-Imports DevExpress.Data
 Imports DevExpress.XtraPrinting
 
 
@@ -39,7 +38,7 @@ Partial Public Class frmPrincipal
         Try
             For J = 0 To UBound(DataFacturas)
                 largoSerie = DataFacturas(J).Serie.Length
-                If Int(DataFacturas(J).unico) = Int(Me.tvFechas.SelectedNode.Tag) Then
+                If DataFacturas(J).unico = Int(Me.tvFechas.SelectedNode.Tag) Then
                     fileName = DataFacturas(J).Archivo
                     vSerie = DataFacturas(J).Serie & DataFacturas(J).Folio
                     Me.tvFechas.SelectedNode.BackColor = Color.LightBlue
@@ -76,7 +75,7 @@ salir:
             ' Cents are taken from the fraction. For example, 1234.56 gives 1234 and 0.56 * 100 =
             ' 56. CInt rounds, so a result such as 55.9999 still becomes 56.
             DecimalTotal = CInt((Total - Int(Total)) * 100)
-            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
+            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).PadLeft(2, "0"c) & "/100"
             ' "ExpedidoEn" limits each lookup to the ExpedidoEn child of emisor, unlike the "***"
             ' lookups above.
             ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "ExpedidoEn") & " " &
@@ -136,7 +135,7 @@ salir:
         Try
             For J = 0 To UBound(DataFacturas)
                 largoSerie = DataFacturas(J).Serie.Length
-                If Int(DataFacturas(J).unico) = Int(Me.tvEmisor.SelectedNode.Tag) Then
+                If DataFacturas(J).unico = Int(Me.tvEmisor.SelectedNode.Tag) Then
                     fileName = DataFacturas(J).Archivo
                     vSerie = DataFacturas(J).Serie & DataFacturas(J).Folio
                     Me.tvEmisor.SelectedNode.BackColor = Color.LightBlue
@@ -167,7 +166,7 @@ salir:
             Total = ObtieneDatoDeXML(-1, "comprobante", "total", fileName, "***")
             intTotal = Num2Text(Int(Total))
             DecimalTotal = CInt((Total - Int(Total)) * 100)
-            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).ToString.PadLeft(2, "0"c) & "/100"
+            NumTexto = intTotal + " PESOS " + FormatNumber(DecimalTotal, 0).PadLeft(2, "0"c) & "/100"
             ExpedidoEn = ObtieneDatoDeXML(1, "emisor", "calle", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "noExterior", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "colonia", fileName, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "localidad", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "municipio", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "estado", fileName, "ExpedidoEn") & " " & ObtieneDatoDeXML(1, "emisor", "pais", fileName, "ExpedidoEn") & " " &
                           ObtieneDatoDeXML(1, "emisor", "codigoPostal", fileName, "ExpedidoEn")
@@ -262,7 +261,6 @@ salir:
                 If Me.barMensajes.Caption = "" Then
                     Me.PrintControl1.BackColor = Color.Gray
                 End If
-                Me.barMensajes.Caption &= ""
             Case 1
                 Me.PrintControl1.BackColor = Color.Tomato
                 Me.barMensajes.Caption &= " El folio de la factura no existe."

@@ -425,8 +425,6 @@ Partial Public Class frmPrincipal
             regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\SELVOTOR\\VisFact")
         End If
 
-        Dim x As String
-        x = ""
         If Not regKey Is Nothing Then
             Try
                 regKey.SetValue("Folder", rutaFacturas)
