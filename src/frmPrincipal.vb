@@ -381,9 +381,9 @@ Partial Public Class frmPrincipal
 
     Private Sub ChecaRegistro()
         Dim regKey As RegistryKey
-        regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\SELVOTOR\\VisFact", True)
+        regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\SELVOTOR\VisFact", True)
         If regKey Is Nothing Then
-            regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\SELVOTOR\\VisFact")
+            regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\SELVOTOR\VisFact")
         End If
 
         Dim x As String
@@ -420,9 +420,9 @@ Partial Public Class frmPrincipal
     ''' </summary>
     Private Sub ActualizaRegistro()
         Dim regKey As RegistryKey
-        regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\SELVOTOR\\VisFact", True)
+        regKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\SELVOTOR\VisFact", True)
         If regKey Is Nothing Then
-            regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\SELVOTOR\\VisFact")
+            regKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\SELVOTOR\VisFact")
         End If
 
         If Not regKey Is Nothing Then

@@ -7,7 +7,7 @@ Imports VisFact
 ''' program, it chooses an invoice and clicks Salir, which ends the whole process.
 ''' </summary>
 Public Module Programa
-    Public Const Clave As String = "SOFTWARE\\SELVOTOR\\VisFact"
+    Public Const Clave As String = "SOFTWARE\SELVOTOR\VisFact"
     Public ReadOnly Datos As String = AppDomain.CurrentDomain.BaseDirectory
 
     Public Sub Main(ByVal args() As String)
